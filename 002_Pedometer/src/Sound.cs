@@ -1,0 +1,18 @@
+using System;
+using System.Runtime.InteropServices;
+
+public class Sound
+{
+	/// <summary>
+	/// Native sound entry points from coredll; the file name is passed by reference.
+	/// </summary>
+	[DllImport("coredll.dll")]
+	extern public static int WCE_PlaySound(ref string file, IntPtr hinst, int flags);
+    [DllImport("coredll.dll")]
+	extern public static int WCE_PlaySoundBytes(byte[] pBytes, IntPtr mod, int flags);
+
+	public void Play()
+	{
+		
+	}
+}

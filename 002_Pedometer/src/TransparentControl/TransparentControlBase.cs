@@ -1,0 +1,54 @@
+using System;
+using Microsoft.CompactFramework.Design;
+using System.Windows.Forms;
+
+namespace TransparentControl
+{
+    [DesktopCompatible(true)]
+    public partial class TransparentControlBase : Control
+    {
+        /// <summary>
+        /// Empty on purpose so no background is painted, leaving the control borderless and
+        /// see-through.
+        /// </summary>
+        protected override void OnPaintBackground(PaintEventArgs e)
+        {
+            //不显示背影 无边框透明
+        }
+
+        protected override void OnTextChanged(EventArgs e)
+        {
+            base.OnTextChanged(e);
+            // The label may not exist yet when Text is first set.
+            if (textLabel != null)
+            {
+                textLabel.Text = Text;
+            }
+        }
+
+        protected override void OnParentChanged(EventArgs e)
+        {
+            base.OnParentChanged(e);
+
+            if (Parent != null)
+            {
+                // Subscribes to the parent's Move event each time a non-null parent is set; the
+                // handler is never removed here.
+                Parent.Move += MoveHandler;
+                System.ComponentModel.ISite site = Site;
+                // Site is only set at design time, so the cursor manager is created only in the
+                // designer.
+                if (site != null)
+                {
+                    // host is used without a null check; the designer host service is expected to
+                    // be present.
+                    System.ComponentModel.Design.IDesignerHost host = (System.ComponentModel.Design.IDesignerHost)site.GetService(typeof(System.ComponentModel.Design.IDesignerHost));
+
+                    System.ComponentModel.Design.ISelectionService selectionService = (System.ComponentModel.Design.ISelectionService)site.GetService(typeof(System.ComponentModel.Design.ISelectionService));
+
+                    cursorManager = new CursorManager(selectionService, host.RootComponentClassName, this);
+                }
+            }
+        }
+    }
+}
