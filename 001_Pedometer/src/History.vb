@@ -14,7 +14,7 @@ Public Class History
         Cursor.Current = Cursors.WaitCursor
 
         ' The database file pedometer.sdf must sit in the same folder as the executable.
-        conn.ConnectionString = "Persist Security Info = False; Data Source = '" + Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName().CodeBase) + "\pedometer.sdf'; File Mode = 'shared read';"
+        conn.ConnectionString = "Persist Security Info = False; Data Source = '" + Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location) + "\pedometer.sdf'; File Mode = 'shared read';"
         conn.Open()
 
         RetriveHistory()
@@ -72,6 +72,8 @@ Public Class History
         da = New SqlCeDataAdapter(command)
         ds = New DataSet
         da.Fill(ds)
+        ' As on the device, the grid shows the saved rows alone, with no row for adding one.
+        ds.Tables(0).DefaultView.AllowNew = False
         DataGridHistory.DataSource = ds.Tables(0)
         DataGridHistory.Refresh()
 

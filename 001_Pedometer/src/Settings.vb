@@ -102,7 +102,7 @@ Public Class Settings
         ' Database creation moved here so that the database is created a the settings
         ' menu is accessed... The only menu that is always clicked... 
         ' Database creation
-        Dim localFolderPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+        Dim localFolderPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
 
         ' Create the database if it does not exist yet.
         If (File.Exists(localFolderPath + "\pedometer.sdf")) = False Then

@@ -7,6 +7,10 @@ namespace TransparentControl
     [DesktopCompatible(true)]
     public partial class TransparentControlBase : Control
     {
+        // Shows the text in the designer only; at run time the control paints its text itself.
+        private Label textLabel;
+        private CursorManager cursorManager;
+
         /// <summary>
         /// Empty on purpose so no background is painted, leaving the control borderless and
         /// see-through.
@@ -19,6 +23,7 @@ namespace TransparentControl
         protected override void OnTextChanged(EventArgs e)
         {
             base.OnTextChanged(e);
+            Invalidate();
             // The label may not exist yet when Text is first set.
             if (textLabel != null)
             {
@@ -47,8 +52,17 @@ namespace TransparentControl
                     System.ComponentModel.Design.ISelectionService selectionService = (System.ComponentModel.Design.ISelectionService)site.GetService(typeof(System.ComponentModel.Design.ISelectionService));
 
                     cursorManager = new CursorManager(selectionService, host.RootComponentClassName, this);
+                    textLabel = new Label();
+                    textLabel.Text = Text;
+                    Controls.Add(textLabel);
                 }
             }
+        }
+
+        private void MoveHandler(object sender, EventArgs e)
+        {
+            // What the control covers of its parent's background has moved with the parent.
+            Invalidate();
         }
     }
 }

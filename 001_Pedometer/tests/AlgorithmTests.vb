@@ -1,0 +1,8 @@
+Public Class AlgorithmTests
+    <Fact>
+    Public Sub SwingOfThreeAcrossTheCentreLineIsAStep()
+        ' At rest the buffer holds 0; a reading of -4 puts the centre line at -2, between the two.
+        Assert.Equal(1, New Algorithm().DetectStep(-4, 0, 0))
+        Assert.Equal(0, New Algorithm().DetectStep(-2, 0, 0))
+    End Sub
+End Class
