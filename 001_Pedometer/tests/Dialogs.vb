@@ -19,6 +19,23 @@ Module Dialogs
         Registry.CurrentUser.DeleteSubKeyTree("Software\zenladex", False)
         File.Delete(Database)
         MainForm.Authentication = False
+        Environment.SetEnvironmentVariable("PEDOMETER_SENSOR", Nothing)
+        Environment.SetEnvironmentVariable("PEDOMETER_BATTERY", Nothing)
+    End Sub
+
+    Public Sub Store(ByVal name As String, ByVal value As String)
+        Registry.CurrentUser.CreateSubKey("Software\zenladex\Pedometer").SetValue(name, value)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the program's timers until done holds, for ten seconds at most.
+    ''' </summary>
+    Public Sub RunUntil(ByVal done As Func(Of Boolean))
+        Dim deadline As DateTime = DateTime.Now.AddSeconds(10)
+        Do Until done() OrElse DateTime.Now > deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop
     End Sub
 
     Public Function Query(ByVal sql As String) As DataTable
@@ -33,16 +50,14 @@ Module Dialogs
     End Function
 
     ''' <summary>
-    ''' Once a form that matches shows, hands it to answer. The timer is returned so that a test
-    ''' that expects no such form can stop it.
+    ''' Hands each form that matches to answer as it shows, until the returned timer is disposed.
     ''' </summary>
     Public Function WhenShown(ByVal matches As Func(Of Form, Boolean), ByVal answer As Action(Of Form)) As Timer
         Dim timer As New Timer()
         timer.Interval = 50
         AddHandler timer.Tick, Sub()
                                    For Each form As Form In Application.OpenForms
-                                       If matches(form) Then
-                                           timer.Dispose()
+                                       If form.Visible AndAlso matches(form) Then
                                            answer(form)
                                            Return
                                        End If
@@ -52,11 +67,15 @@ Module Dialogs
         Return timer
     End Function
 
+    Public Function IsMessageBox(ByVal form As Form) As Boolean
+        Return form.GetType().Name = "MessageBoxForm"
+    End Function
+
     ''' <summary>
-    ''' Clicks a button of the next message box.
+    ''' Clicks a button of each message box.
     ''' </summary>
     Public Function ClickOnMessageBox(ByVal button As String) As Timer
-        Return WhenShown(Function(f) f.GetType().Name = "MessageBoxForm",
+        Return WhenShown(AddressOf IsMessageBox,
                          Sub(f) f.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick())
     End Function
 End Module

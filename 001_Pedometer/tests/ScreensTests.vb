@@ -25,11 +25,12 @@ Public Class ScreensTests
             Assert.Equal("Pedometer", main.Text)
             For Each item As MenuItem In {main.MenuItemSettings, main.MenuItemHistory, main.MenuItemAbout}
                 Dim opened As Form = Nothing
-                WhenShown(Function(f) f IsNot main, Sub(f)
-                                                       opened = f
-                                                       f.Close()
-                                                   End Sub)
-                item.PerformClick()
+                Using WhenShown(Function(f) f IsNot main, Sub(f)
+                                                             opened = f
+                                                             f.Close()
+                                                         End Sub)
+                    item.PerformClick()
+                End Using
                 Assert.Equal(item.Text, opened.Text)
             Next
         End Using
@@ -45,8 +46,9 @@ Public Class ScreensTests
         settings.ComboBoxDistanceUnit.Text = "km"
         settings.TextBoxStepLengthInch.Text = "28"
         settings.CheckBoxShowToolbar.Checked = True
-        ClickOnMessageBox("OK")
-        settings.ButtonOk.PerformClick()
+        Using ClickOnMessageBox("OK")
+            settings.ButtonOk.PerformClick()
+        End Using
         Assert.True(settings.IsDisposed)
         Assert.Equal("28", Registry.CurrentUser.OpenSubKey("Software\zenladex\Pedometer").GetValue("Step length inch"))
 
@@ -78,8 +80,9 @@ Public Class ScreensTests
         Dim rows As DataTable = history.DataGridHistory.DataSource
         Assert.Equal({#3/1/2026 9:30:15 AM#, #3/1/2026 9:30:15 AM#, #1/5/2026 8:00:00 AM#}, rows.Rows.Cast(Of DataRow).Select(Function(r) r(0)))
 
-        ClickOnMessageBox("OK")
-        history.MenuItemDelete.PerformClick()
+        Using ClickOnMessageBox("OK")
+            history.MenuItemDelete.PerformClick()
+        End Using
         rows = history.DataGridHistory.DataSource
         Assert.Equal({"0:10:00"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r(1)))
         history.Close()
@@ -93,10 +96,10 @@ Public Class ScreensTests
         history.Show()
         Dim asked As Boolean = False
         ' A message box would be answered, and seen, before PerformClick returns.
-        Using WhenShown(Function(f) f.GetType().Name = "MessageBoxForm", Sub(f)
-                                                                           asked = True
-                                                                           f.Close()
-                                                                       End Sub)
+        Using WhenShown(AddressOf IsMessageBox, Sub(f)
+                                                    asked = True
+                                                    f.Close()
+                                                End Sub)
             history.MenuItemDelete.PerformClick()
         End Using
         Assert.False(asked)
