@@ -28,4 +28,9 @@ Public Class FormBase
         background = b
     End Sub
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then background.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
 End Class

@@ -209,8 +209,9 @@ Public Class MainForm
     End Sub
 
     Private Sub MenuItemAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemAbout.Click
-        Dim form As New About
-        form.ShowDialog()
+        Using form As New About
+            form.ShowDialog()
+        End Using
     End Sub
 
     Private Sub MenuItemExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemExit.Click

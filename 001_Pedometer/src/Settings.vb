@@ -162,6 +162,7 @@ Public Class Settings
     End Sub
 
     Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click
+        pedometer.Close()
         Close()
     End Sub
 End Class

@@ -43,12 +43,6 @@ Public Class Algorithm
 
         End If
 
-        If (currentSampleArrayIndex > bufferArraySize) Then
-            currentSampleArrayIndex = 1
-            previousSampleArrayIndex = bufferArraySize
-
-        End If
-
         XYZData(currentSampleArrayIndex) = rssdat
 
         If (rssdat > newmax) Then
@@ -64,14 +58,18 @@ Public Class Algorithm
         ' Rounds to even: newmax 10, newmin 3 gives 6.5, which becomes 6.
         avg = CType((newmax + newmin) / 2, Integer)
 
-        If (previousSampleArrayIndex <> bufferArraySize) Then
-            previousSampleArrayIndex = currentSampleArrayIndex
-            currentSampleArrayIndex += 1
+        previousSampleArrayIndex = currentSampleArrayIndex
+        currentSampleArrayIndex += 1
+
+        If (currentSampleArrayIndex > bufferArraySize) Then
+            currentSampleArrayIndex = 1
+            previousSampleArrayIndex = bufferArraySize
+
         End If
 
 
-        ' Requires newmax - newmin of at least 3, with the earlier slot below avg and the later
-        ' slot above it.
+        ' Requires newmax - newmin of at least 3, with the newest reading below avg and the oldest,
+        ' the next to be overwritten, above it.
         If XYZData(previousSampleArrayIndex) < avg And XYZData(currentSampleArrayIndex) > avg And (newmax - newmin) >= threshhold Then
 
             Return 1

@@ -18,7 +18,7 @@ Public Class WalkTests
     ''' reading, which repeated gives no more steps.
     ''' </summary>
     Private Shared Function Record() As Integer()
-        Dim xs As Integer() = Enumerable.Range(0, 12).Select(Function(i) If(i Mod 2 = 0, 0, -4)).ToArray()
+        Dim xs As Integer() = Enumerable.Range(0, 11).Select(Function(i) If(i Mod 2 = 0, 0, -4)).ToArray()
         Dim file As String = Path.GetTempFileName()
         IO.File.WriteAllLines(file, xs.Select(Function(x, i) x & " 0 " & If(i = xs.Length - 1, 7, 0)))
         Environment.SetEnvironmentVariable("PEDOMETER_SENSOR", file)
@@ -28,7 +28,7 @@ Public Class WalkTests
     Private Shared Sub Walk(ByVal main As MainForm)
         main.Show()
         main.MenuItemStart.PerformClick()
-        RunUntil(Function() main.LabelDebug.Text.StartsWith("-4 0 7"))
+        RunUntil(Function() main.LabelDebug.Text.StartsWith("0 0 7"))
         main.MenuItemStart.PerformClick()
     End Sub
 

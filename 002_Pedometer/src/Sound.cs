@@ -4,10 +4,10 @@ using System.Runtime.InteropServices;
 public class Sound
 {
 	/// <summary>
-	/// Native sound entry points from coredll; the file name is passed by reference.
+	/// Native sound entry points from coredll.
 	/// </summary>
 	[DllImport("coredll.dll")]
-	extern public static int WCE_PlaySound(ref string file, IntPtr hinst, int flags);
+	extern public static int WCE_PlaySound(string file, IntPtr hinst, int flags);
     [DllImport("coredll.dll")]
 	extern public static int WCE_PlaySoundBytes(byte[] pBytes, IntPtr mod, int flags);
 

@@ -10,6 +10,8 @@ namespace TransparentControl
         // Shows the text in the designer only; at run time the control paints its text itself.
         private Label textLabel;
         private CursorManager cursorManager;
+        // The parent whose Move event MoveHandler is subscribed to.
+        private Control movedParent;
 
         /// <summary>
         /// Empty on purpose so no background is painted, leaving the control borderless and
@@ -35,10 +37,14 @@ namespace TransparentControl
         {
             base.OnParentChanged(e);
 
+            // Leaves the old parent's Move event before following the new parent's.
+            if (movedParent != null)
+            {
+                movedParent.Move -= MoveHandler;
+            }
+            movedParent = Parent;
             if (Parent != null)
             {
-                // Subscribes to the parent's Move event each time a non-null parent is set; the
-                // handler is never removed here.
                 Parent.Move += MoveHandler;
                 System.ComponentModel.ISite site = Site;
                 // Site is only set at design time, so the cursor manager is created only in the
