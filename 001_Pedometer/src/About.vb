@@ -1,4 +1,3 @@
-Imports Util
 Public Class About
     Inherits FormBase
 
