@@ -17,7 +17,7 @@ Public Class FormBase
         e.Graphics.DrawImage(background, 0, 0)
     End Sub
 
-    Public ReadOnly Property BackgroundImage() As System.Drawing.Image Implements IControlBackground.BackgroundImage
+    Public Shadows ReadOnly Property BackgroundImage() As System.Drawing.Image Implements IControlBackground.BackgroundImage
         Get
             Return background
         End Get

@@ -11,16 +11,16 @@ namespace Pedometer
 	[DesktopCompatible(true)]
 	public class FormBase:Form
 	{
-		public Image BackgroundImage1
+		public Image FormBackgroundImage
 		{
 			get { return base.BackgroundImage; }
 		}
 
 		/// <summary>
-		/// Hides Form.BackgroundImage so the shared image is returned; BackgroundImage1 still
-		/// exposes the base value.
+		/// Hides Form.BackgroundImage so the shared image is returned; FormBackgroundImage
+		/// still exposes the form's own.
 		/// </summary>
-		public Image BackgroundImage
+		public new Image BackgroundImage
 		{
 			get { return RuntimeData.BackgroundImage; }
 		}
